@@ -98,6 +98,20 @@ Public Class Form1
     End If
   End Sub
 
+  ''' <summary>
+  ''' Starts a new sequence with this click as its first: later clicks must come from the same owner
+  ''' and mouse button, and fall in the double-click area centred on this click point.
+  ''' </summary>
+  Private Sub ClickTimer_Initialise(ByVal aOwnerControl As String, ByVal aMouseButton As System.Windows.Forms.MouseButtons, ByVal aClickPoint As Point)
+    fClickOwner = aOwnerControl
+    fClickButton = aMouseButton
+    fClickArea = New Rectangle(aClickPoint.X - fClickSize.Width \ 2, aClickPoint.Y - fClickSize.Height \ 2, _
+                               fClickSize.Width, fClickSize.Height)
+    fClickCount = 1
+    fClickTimer.Interval = fClickDelay
+    fClickTimer.Start()
+  End Sub
+
 #End Region '   MultiClick Code
 
 #Region "Clickable Controls"
